@@ -55,10 +55,11 @@ Public Class Form1
     End Sub
 
     Private Sub AçToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AçToolStripMenuItem.Click
-        OpenFileDialog1.ShowDialog()
-        ' Setting ImageLocation loads the file into PictureBox1.Image, which the filters then
-        ' read.
-        PictureBox1.ImageLocation = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            ' Setting ImageLocation loads the file into PictureBox1.Image, which the filters then
+            ' read.
+            PictureBox1.ImageLocation = OpenFileDialog1.FileName
+        End If
     End Sub
 
     Private Sub TemizleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TemizleToolStripMenuItem.Click
@@ -186,9 +187,10 @@ Public Class Form1
     End Sub
 
     Private Sub KaydetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KaydetToolStripMenuItem.Click
-        SaveFileDialog1.ShowDialog()
-        ' ".jpg" is appended to whatever name was chosen in the dialog.
-        PictureBox1.Image.Save(SaveFileDialog1.FileName & ".jpg")
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            ' ".jpg" is appended to whatever name was chosen in the dialog.
+            PictureBox1.Image.Save(SaveFileDialog1.FileName & ".jpg")
+        End If
 
     End Sub
 

@@ -17,14 +17,14 @@ Public Class Form1Tests
         Return colors.Select(Function(c) c.ToArgb()).ToArray()
     End Function
 
-    ' Presses the default button of the file dialog that the next click opens.
-    Private Shared Sub AcceptNextDialog()
+    ' Presses the default or the cancel button of the file dialog that the next click opens.
+    Private Shared Sub AnswerNextDialog(accept As Boolean)
         Dim timer As New Timer With {.Interval = 300}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.AcceptButton IsNot Nothing Then
                                            timer.Stop()
-                                           open.AcceptButton.PerformClick()
+                                           Call If(accept, open.AcceptButton, open.CancelButton).PerformClick()
                                            Exit For
                                        End If
                                    Next
@@ -47,7 +47,12 @@ Public Class Form1Tests
             bmp.SetPixel(1, 0, Color.FromArgb(10, 20, 30))
             bmp.Save(path, Imaging.ImageFormat.Png)
             form.OpenFileDialog1.FileName = path
-            AcceptNextDialog()
+            Dim placeholder = form.PictureBox1.Image
+            AnswerNextDialog(False)
+            form.AçToolStripMenuItem.PerformClick()
+            Assert.Null(form.PictureBox1.ImageLocation)
+            Assert.Same(placeholder, form.PictureBox1.Image)
+            AnswerNextDialog(True)
             form.AçToolStripMenuItem.PerformClick()
             Dim waited = Stopwatch.StartNew()
             While form.PictureBox1.Image.Width <> 2 AndAlso waited.ElapsedMilliseconds < 10000
@@ -62,7 +67,10 @@ Public Class Form1Tests
         Dim path = System.IO.Path.Combine(System.IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Using form As New Form1()
             form.SaveFileDialog1.FileName = path
-            AcceptNextDialog()
+            AnswerNextDialog(False)
+            Run(form, "KaydetToolStripMenuItem", Color.FromArgb(10, 20, 30))
+            Assert.False(System.IO.File.Exists(path & ".jpg"))
+            AnswerNextDialog(True)
             Run(form, "KaydetToolStripMenuItem", Color.FromArgb(10, 20, 30))
             Using saved As New Bitmap(path & ".jpg")
                 Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), saved.GetPixel(0, 0).ToArgb())
