@@ -189,7 +189,7 @@ Public Class Form1
     Private Sub KaydetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KaydetToolStripMenuItem.Click
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             ' ".jpg" is appended to whatever name was chosen in the dialog.
-            PictureBox1.Image.Save(SaveFileDialog1.FileName & ".jpg")
+            PictureBox1.Image.Save(SaveFileDialog1.FileName & ".jpg", Imaging.ImageFormat.Jpeg)
         End If
 
     End Sub
