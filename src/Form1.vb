@@ -157,20 +157,20 @@ Public Class Form1
     Private Sub BeşiktaşToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BeşiktaşToolStripMenuItem.Click
         haritam = PictureBox1.Image
         Dim x, y As Integer
-        Dim sum As Double
+        Dim average As Double
         x = 0
         y = 0
-        sum = 0
+        average = 0
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = haritam.Width
         While x < haritam.Width
             While y < haritam.Height
                 haritam.GetPixel(x, y)
-                sum = (Convert.ToDouble(haritam.GetPixel(x, y).R) + Convert.ToDouble(haritam.GetPixel(x, y).G) + Convert.ToDouble(haritam.GetPixel(x, y).B)) / 3
+                average = (Convert.ToDouble(haritam.GetPixel(x, y).R) + Convert.ToDouble(haritam.GetPixel(x, y).G) + Convert.ToDouble(haritam.GetPixel(x, y).B)) / 3
                 ' A mean of three whole-number channels is a multiple of one third, so it never
                 ' equals 127.5. For example, (128,128,127) averages 127.67 and turns white, while
                 ' (127,127,128) averages 127.33 and turns black.
-                If sum > 127.5 Then
+                If average > 127.5 Then
                     haritam.SetPixel(x, y, Color.White)
                 Else
                     haritam.SetPixel(x, y, Color.Black)
@@ -197,20 +197,20 @@ Public Class Form1
     Private Sub GriToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GriToolStripMenuItem.Click
         haritam = PictureBox1.Image
         Dim x, y As Integer
-        Dim sum As Double
+        Dim average As Double
         x = 0
         y = 0
-        sum = 0
+        average = 0
         ProgressBar1.Value = 0
         ProgressBar1.Maximum = haritam.Width
         While x < haritam.Width
             While y < haritam.Height
                 haritam.GetPixel(x, y)
-                sum = (Convert.ToDouble(haritam.GetPixel(x, y).R) + Convert.ToDouble(haritam.GetPixel(x, y).G) + Convert.ToDouble(haritam.GetPixel(x, y).B)) / 3
+                average = (Convert.ToDouble(haritam.GetPixel(x, y).R) + Convert.ToDouble(haritam.GetPixel(x, y).G) + Convert.ToDouble(haritam.GetPixel(x, y).B)) / 3
                 ' Rounding gives a whole value from 0 to 255 for FromArgb. For example, (10,20,31)
                 ' averages 20.33 and becomes 20.
-                sum = Convert.ToInt32(sum)
-                haritam.SetPixel(x, y, Color.FromArgb(sum, sum, sum))
+                average = Convert.ToInt32(average)
+                haritam.SetPixel(x, y, Color.FromArgb(average, average, average))
                 y = y + 1
             End While
             x = x + 1
